@@ -85,7 +85,7 @@ Public Class SearchRadioAppointment
             dt2 = salb.RetrieveAsDt(_critera)
 
             lblPatientID.InnerText = _radioappointment.PatientNo
-            lblName.InnerText = Replace((dt2(0)("SaName")) & "." & _radioappointment.PatientName, "..", ".")
+            lblName.InnerText = Replace((dt2.Rows(0)("SaName")) & "." & _radioappointment.PatientName, "..", ".")
             lblPtDetails.InnerText = "Patient Details"
             lblPtDetails.Visible = True
             lblMobile.InnerText = _radioappointment.Mobile

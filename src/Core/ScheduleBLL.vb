@@ -1,0 +1,4 @@
+Namespace Cylaza.Mediware.CAS.Core
+    Public Class ScheduleBLL
+    End Class
+End Namespace
