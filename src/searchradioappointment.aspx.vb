@@ -10,6 +10,7 @@ Public Class SearchRadioAppointment
             Response.Redirect("ErrorForm.aspx?Message=Session Expired.")
         End If
         AppHistoryDiv.Visible = False
+        AppHistoryDiv.EnableViewState = False
 
         RunScript("dateload();")
         If Not IsPostBack Then

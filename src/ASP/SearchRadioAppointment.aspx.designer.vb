@@ -7,6 +7,7 @@ Namespace ASP
 <System.Runtime.CompilerServices.CompilerGlobalScope()> _
 Public Class radiology_searchradioappointment_aspx
     Inherits Global.SearchRadioAppointment
+    Implements System.Web.SessionState.IRequiresSessionState
 
     Private Shared __initialized As Boolean
 
