@@ -22,7 +22,7 @@ Namespace Cylaza.Mediware.CAS.Core
         ' Parses the text exactly in the format; leaves the date as it was when it can't.
         Public Function ConvertToDate(ByVal text As String, ByRef value As Date, ByVal format As String) As Boolean
             Dim parsed As Date
-            If Not Date.TryParseExact(text, format, CultureInfo.InvariantCulture, DateTimeStyles.AllowWhiteSpaces, parsed) Then Return False
+            If Not Date.TryParseExact(text, format, CultureInfo.InvariantCulture, DateTimeStyles.None, parsed) Then Return False
             value = parsed
             Return True
         End Function
