@@ -125,6 +125,7 @@ Public Class SearchRadioAppointment
 
         Catch ex As Exception
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodInfo.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & Web.HttpContext.Current.Request.RawUrl, ex, "", "")
+            _genFun.RunScript(Me, "ShowError('Error','Failed to Load Patient Details')", False)
         End Try
     End Sub
     Private Sub SearchPatient()
@@ -188,6 +189,9 @@ Public Class SearchRadioAppointment
 
         Catch ex As Exception
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodInfo.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & Web.HttpContext.Current.Request.RawUrl, ex, "", "")
+            grdPatients.DataSource = Nothing
+            grdPatients.DataBind()
+            _genFun.RunScript(Me, "ShowError('Error','Failed to Search Patient Details')", False)
             pt.Dispose()
         End Try
     End Sub
@@ -197,7 +201,7 @@ Public Class SearchRadioAppointment
     End Function
 
     Private Sub RunScript(ByVal Script As String)
-        ScriptManager.RegisterClientScriptBlock(Me, Me.GetType(), Date.Now.ToString("yyyyMMddHHmmss"), Script, True)
+        ScriptManager.RegisterClientScriptBlock(Me, Me.GetType(), Date.Now.ToString("yyyyMMddHHmmss") & Script, Script, True)
     End Sub
     Private Sub ShowMessage(ByVal sMessage As String, Optional bAutoHide As Boolean = True)
         Dim Script As String
