@@ -308,7 +308,7 @@ Public Class radiology_searchradioappointment_aspx
 
     Public Sub __DataBinding__control13(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim target As ImageButton = CType(sender, ImageButton)
-        Dim container As IDataItemContainer = CType(CObj(target.BindingContainer), IDataItemContainer)
+        Dim container As IDataItemContainer = CType(target.BindingContainer, IDataItemContainer)
         target.CommandArgument = System.Convert.ToString(DataBinder.Eval(container, "DataItem.BK_SLNO"), CultureInfo.CurrentCulture)
     End Sub
 
@@ -364,7 +364,6 @@ Public Class radiology_searchradioappointment_aspx
 
     Public Sub __DataBind__control19(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
-        Dim container As IDataItemContainer = CType(CObj(target.BindingContainer), IDataItemContainer)
         target.SetDataBoundString(0, System.Convert.ToString(Replace(CStr(Me.Eval("SAC_ALIAS") + "." + Me.Eval("PTC_NAME")), "..", "."), CultureInfo.CurrentCulture))
     End Sub
 
@@ -395,7 +394,6 @@ Public Class radiology_searchradioappointment_aspx
 
     Public Sub __DataBind__control22(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
-        Dim container As IDataItemContainer = CType(CObj(target.BindingContainer), IDataItemContainer)
         target.SetDataBoundString(0, System.Convert.ToString(IIf(Me.Eval("PTN_YEARAGE") = 0, "", Me.Eval("PTN_YEARAGE") + "Y") + IIf(Me.Eval("PTN_MONTHAGE") = 0, "", Me.Eval("PTN_MONTHAGE") + "M") + IIf(Me.Eval("PTN_DAYAGE") = 0, "", Me.Eval("PTN_DAYAGE") + "D") + " / " + Me.Eval("Gender"), CultureInfo.CurrentCulture))
     End Sub
 
@@ -456,7 +454,7 @@ Public Class radiology_searchradioappointment_aspx
 
     Public Sub __DataBind__control28(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
-        Dim container As IDataItemContainer = CType(CObj(target.BindingContainer), IDataItemContainer)
+        Dim container As IDataItemContainer = CType(target.BindingContainer, IDataItemContainer)
         target.SetDataBoundString(0, System.Convert.ToString(If(Not IsDBNull(container.DataItem("BOOK_DATE")), New GenFunction().GetDateString(CDate(container.DataItem("BOOK_DATE")), "dd/MM/yyyy"), ""), CultureInfo.CurrentCulture))
     End Sub
 
@@ -497,7 +495,7 @@ Public Class radiology_searchradioappointment_aspx
 
     Public Sub __DataBinding__control32(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim target As HtmlInputHidden = CType(sender, HtmlInputHidden)
-        Dim container As IDataItemContainer = CType(CObj(target.BindingContainer), IDataItemContainer)
+        Dim container As IDataItemContainer = CType(target.BindingContainer, IDataItemContainer)
         target.Value = System.Convert.ToString(DataBinder.Eval(container, "DataItem.BK_SLNO"), CultureInfo.CurrentCulture)
     End Sub
 
@@ -745,7 +743,7 @@ Public Class radiology_searchradioappointment_aspx
 
     Public Sub __DataBind__control41(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
-        Dim container As IDataItemContainer = CType(CObj(target.BindingContainer), IDataItemContainer)
+        Dim container As IDataItemContainer = CType(target.BindingContainer, IDataItemContainer)
         target.SetDataBoundString(0, System.Convert.ToString(If(Not IsDBNull(container.DataItem("Ptd_datetime")), New GenFunction().GetDateString(CDate(container.DataItem("Ptd_datetime")), "dd/MM/yyyy"), ""), CultureInfo.CurrentCulture))
     End Sub
 
